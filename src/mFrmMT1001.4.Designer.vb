@@ -1,0 +1,65 @@
+Partial Class mFrmMT1001
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CntHP As cntHaedPanel.cntHeadPanel
+    Friend WithEvents CntFP As cntFkeyPanel.cntFkeyPanel
+    Friend WithEvents Tab顧客 As System.Windows.Forms.TabControl
+    Friend WithEvents tabメイン As System.Windows.Forms.TabPage
+    Friend WithEvents tab売掛 As System.Windows.Forms.TabPage
+    Friend WithEvents FrmKey As System.Windows.Forms.GroupBox
+    Private WithEvents txt削除日 As NnsTextBox.NnsTextBox
+    Private WithEvents txt最終買上日 As NnsTextBox.NnsTextBox
+    Private WithEvents txt登録日 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl削除日 As System.Windows.Forms.Label
+    Friend WithEvents lbl最終買上日 As System.Windows.Forms.Label
+    Friend WithEvents lbl登録日 As System.Windows.Forms.Label
+    Private WithEvents txt顧客コード As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl顧客コード As System.Windows.Forms.Label
+    Friend WithEvents lbl郵便番号 As System.Windows.Forms.Label
+    Friend WithEvents lbl住所１ As System.Windows.Forms.Label
+    Friend WithEvents lblメールアドレス As System.Windows.Forms.Label
+    Friend WithEvents lbl携帯番号 As System.Windows.Forms.Label
+    Friend WithEvents lblFAX番号 As System.Windows.Forms.Label
+    Friend WithEvents lbl電話番号 As System.Windows.Forms.Label
+    Friend WithEvents lblカナ名 As System.Windows.Forms.Label
+    Friend WithEvents lbl顧客名 As System.Windows.Forms.Label
+    Friend WithEvents lbl履歴コード As System.Windows.Forms.Label
+    Friend WithEvents lbl紹介者 As System.Windows.Forms.Label
+    Friend WithEvents lbl入会日 As System.Windows.Forms.Label
+    Friend WithEvents lbl加入店 As System.Windows.Forms.Label
+    Friend WithEvents lbl親番号 As System.Windows.Forms.Label
+    Private WithEvents txt住所１ As NnsTextBox.NnsTextBox
+    Private WithEvents txt郵便番号 As NnsTextBox.NnsTextBox
+    Private WithEvents txtメールアドレス As NnsTextBox.NnsTextBox
+    Private WithEvents txt携帯番号 As NnsTextBox.NnsTextBox
+    Private WithEvents txtFAX番号 As NnsTextBox.NnsTextBox
+    Private WithEvents txt電話番号 As NnsTextBox.NnsTextBox
+    Private WithEvents txtカナ名 As NnsTextBox.NnsTextBox
+    Private WithEvents txt顧客名 As NnsTextBox.NnsTextBox
+    Private WithEvents txt履歴コード As NnsTextBox.NnsTextBox
+    Private WithEvents txt住所２ As NnsTextBox.NnsTextBox
+    Private WithEvents txt親番号 As NnsTextBox.NnsTextBox
+    Private WithEvents txt加入店 As NnsTextBox.NnsTextBox
+    Private WithEvents txt紹介者 As NnsTextBox.NnsTextBox
+    Private WithEvents txt入会日 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl顧客名売掛 As System.Windows.Forms.Label
+    Friend WithEvents tabその他 As System.Windows.Forms.TabPage
+    Friend WithEvents lbl最終ﾎﾟｲﾝﾄ As System.Windows.Forms.Label
+    Friend WithEvents lbl最終ポイント更新日 As System.Windows.Forms.Label
+    Friend WithEvents lbl売価区分 As System.Windows.Forms.Label
+    Friend WithEvents lbl顧客名その他 As System.Windows.Forms.Label
+    Private WithEvents txt売価区分 As NnsTextBox.NnsTextBox
+    Private WithEvents txt最終ﾎﾟｲﾝﾄ As NnsTextBox.NnsTextBox
+    Private WithEvents txt最終ﾎﾟｲﾝﾄ更新日 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl処理区分 As System.Windows.Forms.Label
+    Private WithEvents txt顧客名売掛 As NnsTextBox.NnsTextBox
+    Private WithEvents txt顧客名その他 As NnsTextBox.NnsTextBox
+    Private WithEvents txt担当者 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl担当者 As System.Windows.Forms.Label
+    Friend WithEvents cmd検索 As System.Windows.Forms.Button
+    Friend WithEvents lbl住所２ As System.Windows.Forms.Label
+    Friend WithEvents lbl住所３ As System.Windows.Forms.Label
+    Private WithEvents txt住所３ As NnsTextBox.NnsTextBox
+    Friend WithEvents chk買上履歴集計 As System.Windows.Forms.CheckBox
+
+End Class
