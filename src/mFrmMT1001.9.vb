@@ -344,7 +344,7 @@ Partial Public Class mFrmMT1001
 				.mintTNMTNO = gintIni端末
 				.mstrPGMID = gstrPGMID
 				'-----------------------------------------
-				Dim rtnOracle As System.Data.OracleClient.OracleTransaction = mcnnMate.BeginTransaction()
+				Dim rtnOracle As System.Data.OracleClient.OracleTransaction = .mcnnMate.BeginTransaction()
 				' The transaction is handed to objURTZ so that the insert and the sales-total
 				' write both run inside it.
 				.mtrnOracle = rtnOracle
