@@ -20,7 +20,7 @@ if ! run "$bin/pg_ctl" -D "$data" status >/dev/null 2>&1; then
     -o "-c listen_addresses=127.0.0.1 -p $port -k /tmp" start >/dev/null
 fi
 for db in "$@"; do
-  psql="psql -h 127.0.0.1 -p $port -U postgres -v ON_ERROR_STOP=1 -q"
+  psql="env PGOPTIONS=-cclient_min_messages=warning psql -h 127.0.0.1 -p $port -U postgres -v ON_ERROR_STOP=1 -q"
   [ $fresh = 1 ] && $psql -d postgres -c "DROP DATABASE IF EXISTS $db" >/dev/null
   if ! $psql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname='$db'" | grep -q 1; then
     $psql -d postgres -c "CREATE DATABASE $db" >/dev/null
