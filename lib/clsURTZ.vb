@@ -53,7 +53,7 @@ Namespace clsURTZ
             Dim cmd As New OracleCommand("INSERT INTO " & strTable & " (KAISHA, S_DATE, TENPO, REGNO, KUBN, KYAKU, CCD, DDATE, DENP, " &
                 "KYKSO, UTIME, DKUBN, DATA1, DATA5, DATA7, TANTO, SYS_DATE, SYS_TIME, TNMTNO, PGMID) VALUES (:kaisha, :sdate, " &
                 ":tenpo, :regno, :kubn, :kyaku, :ccd, :ddate, :denp, :kykso, :utime, :dkubn, :data1, :data5, :data7, :tanto, " &
-                ":sysdate, :systime, :tnmtno, :pgmid)", mcnnMate, mtrnOracle)
+                ":sys_date, :sys_time, :tnmtno, :pgmid)", mcnnMate, mtrnOracle)
             With cmd.Parameters
                 .AddWithValue(":kaisha", mintKaisya) : .AddWithValue(":sdate", mudtKey.intS_DATE)
                 .AddWithValue(":tenpo", mudtKey.intTENPO) : .AddWithValue(":regno", mudtKey.intREGNO)
@@ -63,7 +63,7 @@ Namespace clsURTZ
                 .AddWithValue(":utime", mudtT(i).intUTIME) : .AddWithValue(":dkubn", mudtT(i).intDKUBN)
                 .AddWithValue(":data1", mudtT(i).DecDATA1) : .AddWithValue(":data5", mudtT(i).DecDATA5)
                 .AddWithValue(":data7", mudtT(i).DecDATA7) : .AddWithValue(":tanto", mlngTANTO)
-                .AddWithValue(":sysdate", mintSysDate) : .AddWithValue(":systime", mintSysTime)
+                .AddWithValue(":sys_date", mintSysDate) : .AddWithValue(":sys_time", mintSysTime)
                 .AddWithValue(":tnmtno", mintTNMTNO) : .AddWithValue(":pgmid", mstrPGMID)
             End With
             Return cmd

@@ -31,8 +31,8 @@ Friend Module modRecord
     End Function
 
     ''' <summary>Empties a record: strings "", numbers 0</summary>
-    Friend Function fncClear(Of T)(ByVal udt As T) As T
-        Dim obj As Object = udt
+    Friend Function fncClear(Of T As Structure)(ByVal udt As T) As T
+        Dim obj As ValueType = udt
         For Each p In fncFields(GetType(T))
             If p.Value.FieldType Is GetType(String) Then p.Value.SetValue(obj, "")
         Next
@@ -40,14 +40,14 @@ Friend Module modRecord
     End Function
 
     ''' <summary>Reads the first row of the key into the record; False when there is none</summary>
-    Friend Function fncRead(Of T)(ByVal cnn As OracleConnection, ByVal strSQL As String, ByRef udt As T, ByVal ParamArray objKey() As Object) As Boolean
+    Friend Function fncRead(Of T As Structure)(ByVal cnn As OracleConnection, ByVal strSQL As String, ByRef udt As T, ByVal ParamArray objKey() As Object) As Boolean
         Using cmd As New OracleCommand(strSQL, cnn)
             For i As Integer = 0 To objKey.Length - 1
                 cmd.Parameters.AddWithValue(":k" & i, objKey(i))
             Next
             Using rdr As OracleDataReader = cmd.ExecuteReader()
                 If Not rdr.Read() Then Return False
-                Dim obj As Object = fncClear(udt)
+                Dim obj As ValueType = fncClear(udt)
                 For Each p In fncFields(GetType(T))
                     Dim v As Object = rdr(p.Key)
                     If v IsNot Nothing Then p.Value.SetValue(obj, Convert.ChangeType(v, p.Value.FieldType))
@@ -59,7 +59,7 @@ Friend Module modRecord
     End Function
 
     ''' <summary>Inserts the record, or updates the row of strWhere (keys :k0, :k1 …); True when a row was written</summary>
-    Friend Function fncWrite(Of T)(ByVal cnn As OracleConnection, ByVal strTable As String, ByVal udt As T, ByVal strWhere As String, ByVal ParamArray objKey() As Object) As Boolean
+    Friend Function fncWrite(Of T As Structure)(ByVal cnn As OracleConnection, ByVal strTable As String, ByVal udt As T, ByVal strWhere As String, ByVal ParamArray objKey() As Object) As Boolean
         Dim lstCol As New List(Of String)
         Using cmd As New OracleCommand()
             cmd.Connection = cnn
