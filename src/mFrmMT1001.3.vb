@@ -388,7 +388,7 @@ Partial Public Class mFrmMT1001
                         txt履歴コード.Text = Format((objKComF.mlngOutCD), "#0")
                         txt履歴コード.Text = fncGet顧客名(objKComF.mlngOutCD)
                     Case "txt郵便番号"
-                        txt郵便番号.Text = Format(objKComF.mlngOutCD, "000-000")
+                        txt郵便番号.Text = Format(objKComF.mlngOutCD, "000-0000")
                         ' Address lines are filled from the postal lookup only when empty, so
                         ' typed addresses are kept.
                         If txt住所１.Text.Trim = Nothing Then

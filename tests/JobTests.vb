@@ -92,3 +92,166 @@ Public Class JobTests2
                End Sub)
     End Sub
 End Class
+
+Public Class JobTests3
+
+    <Fact>
+    Public Sub Mode_keys_colour_the_screen_F3_clears_and_F1_closes()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.FKey(frm, 6)
+                   Assert.Equal(gcolB新規, frm.BackColor)
+                   Assert.Equal("新規登録", Ctl(Of Label)(frm, "lbl処理区分").Text)
+                   UI.FKey(frm, 8)
+                   Assert.Equal(gcolF削除, Ctl(Of Label)(frm, "lbl処理区分").ForeColor)
+                   UI.FKey(frm, 5)
+                   JobTests2.AddCustomer(510, "山田太郎")
+                   UI.Type(frm, "txt顧客コード", "510")
+                   UI.FKey(frm, 3)
+                   Assert.Equal("", Ctl(Of Control)(frm, "txt顧客名").Text)
+                   Assert.True(Ctl(Of Control)(frm, "txt顧客コード").Enabled)
+                   UI.FKey(frm, 1)
+                   Assert.True(frm.IsDisposed OrElse Not frm.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lookup_dialog_fills_the_field_and_its_name()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Sql("INSERT INTO SNAME VALUES (1, 90, 5, '北地区', 0), (1, 90, 7, '南地区', 0)")
+                   UI.Sql("INSERT INTO ZIPMF VALUES (1000001, '東京都千代田区', '千代田')")
+                   JobTests2.AddCustomer(530, "山田太郎")
+                   UI.Reply(UI.Pick("530"))
+                   UI.FKey(frm, 11)
+                   Assert.Equal("530", Ctl(Of Control)(frm, "txt顧客コード").Text)
+                   Assert.Equal("山田太郎", Ctl(Of Control)(frm, "txt顧客名").Text)
+                   UI.FKey(frm, 3)
+                   UI.Type(frm, "txt顧客コード", "800")
+                   Ctl(Of Control)(frm, "txt郵便番号").Focus()
+                   UI.Reply(UI.Pick("1000001"))
+                   UI.Key(frm, Keys.Home)
+                   Assert.Equal("100-0001", Ctl(Of Control)(frm, "txt郵便番号").Text)
+                   Assert.Equal("東京都千代田区", Ctl(Of Control)(frm, "txt住所１").Text)
+                   Ctl(Of TabControl)(frm, "Tab顧客").SelectedIndex = 1
+                   Ctl(Of Control)(frm, "txt地区").Focus()
+                   UI.Reply(UI.Pick("7"))
+                   UI.Key(frm, Keys.Home)
+                   Assert.Equal("7", Ctl(Of Control)(frm, "txt地区").Text)
+                   Assert.Equal("南地区", Ctl(Of Label)(frm, "lbl地区名").Text)
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Leaving_a_field_checks_it_and_fills_names()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Sql("INSERT INTO ZIPMF VALUES (1500001, '東京都渋谷区', '神宮前')")
+                   UI.Type(frm, "txt顧客コード", "801")
+                   UI.Type(frm, "txt郵便番号", "1500001")
+                   Assert.Equal("東京都渋谷区", Ctl(Of Control)(frm, "txt住所１").Text)
+                   Assert.Equal("神宮前", Ctl(Of Control)(frm, "txt住所２").Text)
+                   UI.Type(frm, "txt親番号", "999")
+                   Assert.Equal("顧客未登録", Ctl(Of Label)(frm, "lbl親番号名").Text)
+                   Assert.True(Ctl(Of Control)(frm, "txt親番号").Focused)
+                   UI.Type(frm, "txt親番号", "0")
+                   UI.Type(frm, "txt入会日", "20240229")
+                   Assert.Equal("2025/02/28", Ctl(Of Control)(frm, "txt有効日").Text)
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Kana_typed_into_the_name_becomes_its_reading()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Type(frm, "txt顧客コード", "802")
+                   Dim txt = Ctl(Of Control)(frm, "txt顧客名")
+                   txt.Focus()
+                   UI.Pump(100)
+                   txt.Text = "やまだ"
+                   Assert.Equal("ﾔﾏﾀﾞ", Ctl(Of Control)(frm, "txtカナ名").Text)
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Staff_sign_in_checks_the_password_and_shows_the_staff()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Sql("INSERT INTO TANTO VALUES (1, 2, '田中', 1234, 1)")
+                   UI.Reply(UI.Pick("2"), UI.PassWord("1234"))
+                   UI.FKey(frm, 13)
+                   Dim hp = Ctl(Of cntHaedPanel.cntHeadPanel)(frm, "CntHP")
+                   Assert.Equal("2", hp.mcntHP_NAME(8))
+                   Assert.Equal("田中", hp.mcntHP_NAME(9))
+                   Assert.Equal(2L, glngIni担当者)
+                   UI.Sql("UPDATE TANTO SET PASSWORD = 0 WHERE TANTO_CD = 2")
+                   UI.Reply(UI.Pick("1"))
+                   UI.FKey(frm, 13)
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Settings_open_behind_the_supervisor_password()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Reply(UI.PassWord("1111"))
+                   UI.FKey(frm, 17)
+                   Assert.Contains("パスワードが違います。処理を終了します。", UI.Shown)
+                   Assert.False(Application.OpenForms.OfType(Of FrmMT1001_設定).Any(Function(f) f.Visible))
+                   Dim blnOpen As Boolean
+                   UI.Reply(UI.PassWord("9999"), Sub(f)
+                                                     blnOpen = TypeOf f Is FrmMT1001_設定
+                                                     f.Close()
+                                                 End Sub)
+                   UI.FKey(frm, 17)
+                   Assert.True(blnOpen)
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Output_writes_the_customer_master_to_a_file()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   JobTests2.AddCustomer(520, "山田太郎")
+                   JobTests2.AddCustomer(521, "佐藤花子")
+                   Dim strFile As String = IO.Path.GetTempFileName()
+                   UI.Reply(Sub(f)
+                                Ctl(Of TextBox)(f, "txtFile").Text = strFile
+                                Ctl(Of Button)(f, "cmd実行").PerformClick()
+                                f.Close()
+                            End Sub)
+                   UI.FKey(frm, 9)
+                   Dim strLines = IO.File.ReadAllLines(strFile, Text.Encoding.GetEncoding("Shift_JIS"))
+                   Assert.Equal(3, strLines.Length)
+                   Assert.Contains("""佐藤花子""", strLines(2))
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Keys_move_between_fields_and_tabs()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   UI.Type(frm, "txt顧客コード", "803")
+                   UI.Type(frm, "txt履歴コード", "803")
+                   Assert.True(Ctl(Of Control)(frm, "txt顧客名").Focused)
+                   UI.Type(frm, "txt備考", "")
+                   Assert.Equal(1, Ctl(Of TabControl)(frm, "Tab顧客").SelectedIndex)
+                   Ctl(Of TabControl)(frm, "Tab顧客").SelectedIndex = 2
+                   Dim chk = Ctl(Of CheckBox)(frm, "chk売掛")
+                   chk.Focus()
+                   UI.Key(frm, Keys.Space)
+                   Assert.True(chk.Checked)
+                   Dim e As New KeyPressEventArgs("a"c)
+                   Dim tel = Ctl(Of TextBox)(frm, "txt電話番号")
+                   GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tel, New Object() {e})
+                   Assert.True(e.Handled)
+                   frm.Close()
+               End Sub)
+    End Sub
+End Class

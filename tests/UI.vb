@@ -66,19 +66,19 @@ Public Module UI
         Return Sub(f) f.DialogResult = res
     End Function
 
+    ''' <summary>Answers the topmost modal window once: a queued reply, or Close</summary>
     Private Sub subAnswer(ByVal sender As Object, ByVal e As EventArgs)
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not frm.Modal OrElse Not frm.Visible OrElse mhshSeen.Contains(frm) Then Continue For
-            mhshSeen.Add(frm)
-            Dim fld As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Shown.Add(If(fld Is Nothing, frm.Text, CStr(fld.GetValue(frm))))
-            If mqueReply.Count > 0 Then
-                mqueReply.Dequeue()(frm)
-            Else
-                frm.Close()
-            End If
-        Next
         mhshSeen.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
+        Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If frm Is Nothing OrElse mhshSeen.Contains(frm) Then Exit Sub
+        mhshSeen.Add(frm)
+        Dim fld As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Shown.Add(If(fld Is Nothing, frm.Text, CStr(fld.GetValue(frm))))
+        If mqueReply.Count > 0 Then
+            mqueReply.Dequeue()(frm)
+        Else
+            frm.Close()
+        End If
     End Sub
 
     ''' <summary>Empties the test database's customer data and the record of shown windows</summary>
@@ -122,11 +122,33 @@ Public Module UI
 
     ''' <summary>A key pressed on the form, as its KeyDown (and KeyUp) sees it</summary>
     Public Sub Key(ByVal frm As Form, ByVal k As Keys)
-        Dim e As New KeyEventArgs(k)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {e})
+        KeyOnly(frm, k)
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {New KeyEventArgs(k)})
         Pump()
     End Sub
+
+    ''' <summary>A key down on a form, with nothing handled after it (for replies to dialogs)</summary>
+    Public Sub KeyOnly(ByVal frm As Form, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>A reply to the look-up dialog: the row of the code, then Enter</summary>
+    Public Function Pick(ByVal strCode As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim lvw As ListView = Ctl(Of ListView)(f, "lvwList")
+                   lvw.SelectedItems.Clear()
+                   lvw.Items.Cast(Of ListViewItem).First(Function(i) i.Text = strCode).Selected = True
+                   KeyOnly(f, Keys.Enter)
+               End Sub
+    End Function
+
+    ''' <summary>A reply to the password dialog: the number, then OK</summary>
+    Public Function PassWord(ByVal strPass As String) As Action(Of Form)
+        Return Sub(f)
+                   Ctl(Of TextBox)(f, "txtPassWord").Text = strPass
+                   Ctl(Of Button)(f, "cmdOK").PerformClick()
+               End Sub
+    End Function
 
     ''' <summary>A function key of the F-key panel (13..24: with Shift)</summary>
     Public Sub FKey(ByVal frm As Form, ByVal n As Integer)
