@@ -10,7 +10,7 @@ Namespace cntHaedPanel
         Public mcntHP_NAME(9) As String
         Private mlblTitle As New Label With {.Dock = DockStyle.Top, .Height = 40, .TextAlign = ContentAlignment.MiddleCenter,
                                             .Font = New Font(FontFamily.GenericSansSerif, 16, FontStyle.Bold)}
-        Private mlblInfo As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleLeft,
+        Private mlblInfo As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleRight,
                                            .Font = New Font(FontFamily.GenericSansSerif, 10)}
 
         Public Sub New()

@@ -416,7 +416,7 @@ Partial Class mFrmMT1001
         Me.txtポイントランク.Nnsﾏｲﾅｽ = False
         Me.txtポイントランク.Size = New System.Drawing.Size(80, 22)
         Me.txtポイントランク.TabIndex = 102
-        Me.txtポイントランク.Tag = "32"
+        Me.txtポイントランク.Tag = "57"
         CType(Me.txtポイントランク, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtポイントランク.Visible = False
         '

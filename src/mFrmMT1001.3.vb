@@ -386,7 +386,6 @@ Partial Public Class mFrmMT1001
                         txt履歴コード.Focus()
                     Case "txt履歴コード"
                         txt履歴コード.Text = Format((objKComF.mlngOutCD), "#0")
-                        txt履歴コード.Text = fncGet顧客名(objKComF.mlngOutCD)
                     Case "txt郵便番号"
                         txt郵便番号.Text = Format(objKComF.mlngOutCD, "000-0000")
                         ' Address lines are filled from the postal lookup only when empty, so

@@ -238,7 +238,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Public Sub TabCon_Draw(ByVal sender As Object, _
-    ByVal e As System.Windows.Forms.DrawItemEventArgs)
+    ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles Tab顧客.DrawItem
 
 
         Dim myBrush As System.Drawing.Brush

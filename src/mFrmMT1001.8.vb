@@ -68,7 +68,7 @@ Partial Public Class mFrmMT1001
             If mbln有効(33) Then .mintDMFLG = Val(txtDM.Text)
             If mbln有効(34) Then If chkメール送付.Checked = True Then .mintMAILFLG = 1 Else .mintMAILFLG = 0
             If mbln有効(35) Then .mintBKKUBN = txt売価区分.Text.Trim
-            If mbln有効(36) Then If chk売掛.Checked = True Then .mintKAKFLG = 1 Else .mintKAKFLG = 0
+            If mbln有効(36) Then If chk売掛.Checked = True Then .mintKAKFLG = 0 Else .mintKAKFLG = 1
             If mbln有効(37) Then .mlngUOYACD = txt売掛親コード.Text.Trim
             If mbln有効(38) Then .mdecGENDO = txt限度額.Text.Trim
             If mbln有効(39) Then .mintSIME1 = txt締日１.Text.Trim

@@ -201,6 +201,7 @@ Partial Class mFrmMT1001
         Me.Tab顧客.Controls.Add(Me.tab属性)
         Me.Tab顧客.Controls.Add(Me.tab売掛)
         Me.Tab顧客.Controls.Add(Me.tabその他)
+        Me.Tab顧客.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.Tab顧客.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Tab顧客.ItemSize = New System.Drawing.Size(252, 24)
         Me.Tab顧客.Location = New System.Drawing.Point(0, 188)
@@ -394,7 +395,7 @@ Partial Class mFrmMT1001
         Me.txt有効日.Nnsﾏｲﾅｽ = False
         Me.txt有効日.Size = New System.Drawing.Size(103, 22)
         Me.txt有効日.TabIndex = 96
-        Me.txt有効日.Tag = "29"
+        Me.txt有効日.Tag = "59"
         Me.txt有効日.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl有効日
