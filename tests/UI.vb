@@ -72,6 +72,8 @@ Public Module UI
         Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If frm Is Nothing OrElse mhshSeen.Contains(frm) Then Exit Sub
         mhshSeen.Add(frm)
+        RemoveHandler frm.VisibleChanged, AddressOf subForget
+        AddHandler frm.VisibleChanged, AddressOf subForget
         Dim fld As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Shown.Add(If(fld Is Nothing, frm.Text, CStr(fld.GetValue(frm))))
         If mqueReply.Count > 0 Then
@@ -79,6 +81,11 @@ Public Module UI
         Else
             frm.Close()
         End If
+    End Sub
+
+    ''' <summary>A window shown again (the same password dialog) is answered again</summary>
+    Private Sub subForget(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CType(sender, Form).Visible Then mhshSeen.Remove(CType(sender, Form))
     End Sub
 
     ''' <summary>Empties the test database's customer data and the record of shown windows</summary>
@@ -146,7 +153,7 @@ Public Module UI
     Public Function PassWord(ByVal strPass As String) As Action(Of Form)
         Return Sub(f)
                    Ctl(Of TextBox)(f, "txtPassWord").Text = strPass
-                   Ctl(Of Button)(f, "cmdOK").PerformClick()
+                   GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(f, "cmdOK"), New Object() {EventArgs.Empty})
                End Sub
     End Function
 
