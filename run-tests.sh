@@ -7,6 +7,7 @@ if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! fc-list 2>/
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth fonts-ipafont-gothic >/dev/null
 fi
+cmp -s fonts/60-ms-japanese.conf /etc/fonts/conf.d/60-ms-japanese.conf || cp fonts/60-ms-japanese.conf /etc/fonts/conf.d/
 bash stubs/db.sh --fresh mt1001_test
 bash stubs/db.sh mt1001
 if [ -z "${DISPLAY:-}" ]; then
