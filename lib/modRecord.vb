@@ -41,10 +41,7 @@ Friend Module modRecord
 
     ''' <summary>Reads the first row of the key into the record; False when there is none</summary>
     Friend Function fncRead(Of T As Structure)(ByVal cnn As OracleConnection, ByVal strSQL As String, ByRef udt As T, ByVal ParamArray objKey() As Object) As Boolean
-        Using cmd As New OracleCommand(strSQL, cnn)
-            For i As Integer = 0 To objKey.Length - 1
-                cmd.Parameters.AddWithValue(":k" & i, objKey(i))
-            Next
+        Using cmd As OracleCommand = fncCommand(cnn, strSQL, objKey)
             Using rdr As OracleDataReader = cmd.ExecuteReader()
                 If Not rdr.Read() Then Return False
                 Dim obj As ValueType = fncClear(udt)
@@ -61,8 +58,7 @@ Friend Module modRecord
     ''' <summary>Inserts the record, or updates the row of strWhere (keys :k0, :k1 …); True when a row was written</summary>
     Friend Function fncWrite(Of T As Structure)(ByVal cnn As OracleConnection, ByVal strTable As String, ByVal udt As T, ByVal strWhere As String, ByVal ParamArray objKey() As Object) As Boolean
         Dim lstCol As New List(Of String)
-        Using cmd As New OracleCommand()
-            cmd.Connection = cnn
+        Using cmd As OracleCommand = fncCommand(cnn, "", objKey)
             For Each p In fncFields(GetType(T))
                 lstCol.Add(p.Key)
                 cmd.Parameters.AddWithValue(":" & p.Key, If(p.Value.GetValue(udt), ""))
@@ -71,9 +67,6 @@ Friend Module modRecord
                 cmd.CommandText = "INSERT INTO " & strTable & " (" & Join(lstCol.ToArray(), ", ") & ") VALUES (:" & Join(lstCol.ToArray(), ", :") & ")"
             Else
                 cmd.CommandText = "UPDATE " & strTable & " SET " & String.Join(", ", lstCol.ConvertAll(Function(c) c & " = :" & c)) & " WHERE " & strWhere
-                For i As Integer = 0 To objKey.Length - 1
-                    cmd.Parameters.AddWithValue(":k" & i, objKey(i))
-                Next
             End If
             Return cmd.ExecuteNonQuery() > 0
         End Using
@@ -81,10 +74,7 @@ Friend Module modRecord
 
     ''' <summary>The values of the first row of a look-up, or Nothing</summary>
     Friend Function fncRow(ByVal cnn As OracleConnection, ByVal strSQL As String, ByVal ParamArray objKey() As Object) As Object()
-        Using cmd As New OracleCommand(strSQL, cnn)
-            For i As Integer = 0 To objKey.Length - 1
-                cmd.Parameters.AddWithValue(":k" & i, objKey(i))
-            Next
+        Using cmd As OracleCommand = fncCommand(cnn, strSQL, objKey)
             Using rdr As OracleDataReader = cmd.ExecuteReader()
                 If Not rdr.Read() Then Return Nothing
                 Dim objRow(rdr.FieldCount - 1) As Object
@@ -94,6 +84,15 @@ Friend Module modRecord
                 Return objRow
             End Using
         End Using
+    End Function
+
+    ''' <summary>A command with the key values as parameters :k0, :k1 …</summary>
+    Private Function fncCommand(ByVal cnn As OracleConnection, ByVal strSQL As String, ByVal objKey() As Object) As OracleCommand
+        Dim cmd As New OracleCommand(strSQL, cnn)
+        For i As Integer = 0 To objKey.Length - 1
+            cmd.Parameters.AddWithValue(":k" & i, objKey(i))
+        Next
+        Return cmd
     End Function
 
 End Module
