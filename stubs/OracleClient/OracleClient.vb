@@ -8,34 +8,19 @@ Imports Npgsql
 Namespace System.Data.OracleClient
 
     Public Class OracleConnection
-        Implements IDisposable
         Friend mcnn As NpgsqlConnection
 
         Public Sub New(ByVal connectionString As String)
             mcnn = New NpgsqlConnection(connectionString)
         End Sub
 
-        Public ReadOnly Property State As ConnectionState
-            Get
-                Return mcnn.State
-            End Get
-        End Property
-
         Public Sub Open()
             mcnn.Open()
-        End Sub
-
-        Public Sub Close()
-            mcnn.Close()
         End Sub
 
         Public Function BeginTransaction() As OracleTransaction
             Return New OracleTransaction(mcnn.BeginTransaction())
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            mcnn.Dispose()
-        End Sub
     End Class
 
     Public Class OracleTransaction
@@ -65,39 +50,14 @@ Namespace System.Data.OracleClient
     Public Class OracleCommand
         Implements IDisposable
         Private mcmd As New NpgsqlCommand
-        Private mcnn As OracleConnection
-        Private mtrn As OracleTransaction
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal sql As String, ByVal cnn As OracleConnection, Optional ByVal trn As OracleTransaction = Nothing)
             CommandText = sql
-            Connection = cnn
-            Transaction = trn
+            mcmd.Connection = cnn.mcnn
+            If trn IsNot Nothing Then mcmd.Transaction = trn.mtrn
         End Sub
 
         Public Property CommandText As String
-
-        Public Property Connection As OracleConnection
-            Get
-                Return mcnn
-            End Get
-            Set(ByVal value As OracleConnection)
-                mcnn = value
-                mcmd.Connection = If(value Is Nothing, Nothing, value.mcnn)
-            End Set
-        End Property
-
-        Public Property Transaction As OracleTransaction
-            Get
-                Return mtrn
-            End Get
-            Set(ByVal value As OracleTransaction)
-                mtrn = value
-                mcmd.Transaction = If(value Is Nothing, Nothing, value.mtrn)
-            End Set
-        End Property
 
         Public ReadOnly Property Parameters As OracleParameterCollection
             Get
@@ -152,10 +112,6 @@ Namespace System.Data.OracleClient
             End Get
         End Property
 
-        Public Function GetName(ByVal i As Integer) As String
-            Return mrdr.GetName(i)
-        End Function
-
         ' A NULL column reads as Nothing, as the program's Trim and Val calls expect a value.
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
@@ -169,10 +125,6 @@ Namespace System.Data.OracleClient
                 Return mrdr.GetValue(i)
             End Get
         End Property
-
-        Public Sub Close()
-            mrdr.Close()
-        End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
             mrdr.Dispose()
