@@ -11,9 +11,11 @@ cmp -s fonts/60-ms-japanese.conf /etc/fonts/conf.d/60-ms-japanese.conf || cp fon
 bash stubs/db.sh --fresh mt1001_test
 bash stubs/db.sh mt1001
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :57 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  export DISPLAY=:57
-  sleep 1
+  # Xvfb takes the first display that is free and writes its number to fd 3
+  d=$(mktemp)
+  Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$d" >/dev/null 2>&1 &
+  for i in $(seq 100); do [ -s "$d" ] && break; sleep 0.1; done
+  export DISPLAY=:$(head -1 "$d")
 fi
 dotnet build tests/MT1001.Tests.vbproj -nologo -v q
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
