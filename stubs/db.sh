@@ -15,15 +15,15 @@ if [ ! -s "$data/PG_VERSION" ]; then
   mkdir -p "$data"; chown postgres "$data" 2>/dev/null || true
   run "$bin/initdb" -D "$data" -U postgres -A trust -E UTF8 --locale=C >/dev/null
 fi
-if ! "$bin/pg_isready" -q -h 127.0.0.1 -p "$port"; then
+if ! "$bin/pg_isready" -q -h 127.0.0.1 -p "$port" -U postgres; then
   # a pid file left by a server that is gone may name another live process: it goes
   pid=$(head -1 "$data/postmaster.pid" 2>/dev/null || true)
   if [ -n "$pid" ] && ! tr '\0' ' ' </proc/$pid/cmdline 2>/dev/null | grep -q -- "-D $data "; then
     rm -f "$data/postmaster.pid"
   fi
   run "$bin/pg_ctl" -D "$data" -l "$data/server.log" -w \
-    -o "-c listen_addresses=127.0.0.1 -p $port -k /tmp" start >/dev/null || true
-  "$bin/pg_isready" -q -h 127.0.0.1 -p "$port" -t 20 || { tail -20 "$data/server.log"; exit 1; }
+    -o "-c listen_addresses=127.0.0.1 -p $port -k ''" start >/dev/null || true
+  "$bin/pg_isready" -q -h 127.0.0.1 -p "$port" -U postgres -t 20 || { tail -20 "$data/server.log"; exit 1; }
 fi
 for db in "$@"; do
   psql="env PGOPTIONS=-cclient_min_messages=warning psql -h 127.0.0.1 -p $port -U postgres -v ON_ERROR_STOP=1 -q"
