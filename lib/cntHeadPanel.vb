@@ -14,6 +14,7 @@ Namespace cntHaedPanel
                                            .Font = New Font(FontFamily.GenericSansSerif, 10)}
 
         Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
             BackColor = Color.SteelBlue
             ForeColor = Color.White
             Controls.Add(mlblInfo)

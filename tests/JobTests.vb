@@ -202,13 +202,17 @@ Public Class JobTests3
                    UI.FKey(frm, 17)
                    Assert.Contains("パスワードが違います。処理を終了します。", UI.Shown)
                    Assert.False(Application.OpenForms.OfType(Of FrmMT1001_設定).Any(Function(f) f.Visible))
-                   Dim blnOpen As Boolean
+                   Dim blnOpen, blnClosed, blnByF1 As Boolean
                    UI.Reply(UI.PassWord("9999"), Sub(f)
                                                      blnOpen = TypeOf f Is FrmMT1001_設定
-                                                     f.Close()
+                                                     AddHandler f.FormClosing, Sub() blnClosed = True
+                                                     UI.KeyIn(f, Keys.F1)
+                                                     blnByF1 = blnClosed
+                                                     If Not blnByF1 Then f.Close()
                                                  End Sub)
                    UI.FKey(frm, 17)
                    Assert.True(blnOpen)
+                   Assert.True(blnByF1)
                    frm.Close()
                End Sub)
     End Sub

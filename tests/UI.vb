@@ -139,6 +139,20 @@ Public Module UI
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {New KeyEventArgs(k)})
     End Sub
 
+    ''' <summary>A key as the keyboard delivers it: to the control that has the focus, or to the form when none has</summary>
+    Public Sub KeyIn(ByVal frm As Form, ByVal k As Keys)
+        Dim ctl As Control = frm
+        Do
+            Dim chd As Control = ctl.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.ContainsFocus)
+            If chd Is Nothing Then Exit Do
+            ctl = chd
+        Loop
+        Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(k), IntPtr.Zero)
+        If Not ctl.PreProcessMessage(msg) Then
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {msg})
+        End If
+    End Sub
+
     ''' <summary>A reply to the look-up dialog: the row of the code, then Enter</summary>
     Public Function Pick(ByVal strCode As String) As Action(Of Form)
         Return Sub(f)
