@@ -363,10 +363,14 @@ Partial Public Class mFrmMT1001
 					'----------------------
 					bln = False
 				End If
-				' The commit happens only when both steps succeeded.
+				' The commit happens only when both steps succeeded; otherwise both are rolled
+				' back, so no transaction stays open on the shared connection.
 				If bln = True Then
 					rtnOracle.Commit()
+				Else
+					rtnOracle.Rollback()
 				End If
+				rtnOracle.Dispose()
 			End With
 		End If
 		objURTZ = Nothing

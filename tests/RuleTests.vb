@@ -51,6 +51,27 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub A_failed_point_history_write_is_undone_and_the_next_change_works()
+        UI.Run(Sub()
+                   Dim frm = UI.Open()
+                   JobTests2.AddCustomer(513, "山田太郎", 40)
+                   UI.Sql("ALTER TABLE URTZ_RIREKI RENAME TO URTZ_RIREKI_OFF")
+                   UI.Type(frm, "txt顧客コード", "513")
+                   Ctl(Of Control)(frm, "txt最終ﾎﾟｲﾝﾄ").Text = "60"
+                   UI.Reply(UI.Press(DialogResult.Yes))
+                   UI.FKey(frm, 12)
+                   UI.Sql("ALTER TABLE URTZ_RIREKI_OFF RENAME TO URTZ_RIREKI")
+                   Assert.Equal(0L, UI.Sql("SELECT COUNT(*) FROM URTZ"))
+                   UI.Type(frm, "txt顧客コード", "513")
+                   Ctl(Of Control)(frm, "txt最終ﾎﾟｲﾝﾄ").Text = "80"
+                   UI.Reply(UI.Press(DialogResult.Yes))
+                   UI.FKey(frm, 12)
+                   Assert.Equal(20D, UI.Sql("SELECT DATA7 FROM URTZ_RIREKI WHERE CCD = 513"))
+                   frm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Declining_the_confirmation_writes_nothing()
         UI.Run(Sub()
                    Dim frm = UI.Open()

@@ -24,6 +24,7 @@ Namespace System.Data.OracleClient
     End Class
 
     Public Class OracleTransaction
+        Implements IDisposable
         Friend mtrn As NpgsqlTransaction
 
         Friend Sub New(ByVal trn As NpgsqlTransaction)
@@ -36,6 +37,10 @@ Namespace System.Data.OracleClient
 
         Public Sub Rollback()
             mtrn.Rollback()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            mtrn.Dispose()
         End Sub
     End Class
 
