@@ -775,7 +775,7 @@ Partial Class mFrmMT1001
         Me.txt自由２.NnsMaxByte = 4
         Me.txt自由２.NnsMaxValue = CType(9999, Long)
         Me.txt自由２.NnsMinValue = CType(0, Long)
-        Me.txt自由２.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.無条件
+        Me.txt自由２.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.半角数字入力形式
         Me.txt自由２.NnsMsg = "入力は 0-9999 です。"
         Me.txt自由２.NnsNextFocus = False
         Me.txt自由２.NnsOnlyChar = ""

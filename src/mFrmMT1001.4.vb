@@ -246,6 +246,7 @@ Partial Public Class mFrmMT1001
         Dim myText As String
         Dim rect As Rectangle
         Dim sformat As StringFormat
+        Dim blnExitCheck As Boolean = NnsTextBox.NnsTextBox.NnsExitCheckSh
 
         myControl = CType(sender, System.Windows.Forms.TabControl)
         myText = myControl.TabPages.Item(e.Index).Text
@@ -255,7 +256,7 @@ Partial Public Class mFrmMT1001
         rect = New Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
 
         ' The exit check on NnsTextBox is shared and stays off while the tab is painted. It is set
-        ' back to True at the end even if it was False before.
+        ' back to what it was before at the end.
         NnsTextBox.NnsTextBox.NnsExitCheckSh = False
 
         sformat.Alignment = StringAlignment.Center
@@ -273,8 +274,9 @@ Partial Public Class mFrmMT1001
         End If
 
         e.Graphics.DrawString(myText, e.Font, myBrush, rect, sformat)
+        sformat.Dispose()
 
-        NnsTextBox.NnsTextBox.NnsExitCheckSh = True
+        NnsTextBox.NnsTextBox.NnsExitCheckSh = blnExitCheck
 
 
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class mFrmMT1001
             chk買上履歴集計.Checked = True
         End If
 
-		txtDM.Text = Format(mudt項目Data(C_DM送付).mstrNewSet, "0")
+		txtDM.Text = Format(CInt(Val(mudt項目Data(C_DM送付).mstrNewSet)), "0")
 
         If Val(mudt項目Data(C_メール送付).mstrNewSet) = 0 Then
             chkメール送付.Checked = False

@@ -86,7 +86,7 @@ Partial Public Class mFrmMT1001
                             lbl顧客コード.Left = mudt項目Data(i).mintPos1
                             txt顧客コード.Left = mudt項目Data(i).mintPos2
 
-                            lbl顧客コード.TabIndex = mudt項目Data(i).mintIndex
+                            txt顧客コード.TabIndex = mudt項目Data(i).mintIndex
                             ' A mintTabStop of 0 turns the tab stop off, and any other value,
                             ' such as 1 or 2, turns it on. A field with its tab stop off stays
                             ' visible; it is only skipped by the Tab key.
@@ -96,7 +96,7 @@ Partial Public Class mFrmMT1001
                             mbln有効(i) = True
 
                             If mudt項目Data(i).mintIndex > mintLastFieldOfMain Then
-                                mintLastFieldOfMain = i
+                                mintLastFieldOfMain = mudt項目Data(i).mintIndex
                             End If
 
                         Else
@@ -638,6 +638,7 @@ Partial Public Class mFrmMT1001
                     ' デフォルト：非表示
                     lbl親番号.Visible = False
                     txt親番号.Visible = False
+                    lbl親番号名.Visible = False
                     gobjKmf.mbln有効(15) = False
 
                     mbln有効(i) = False
@@ -1987,6 +1988,7 @@ Partial Public Class mFrmMT1001
                             txt最終ﾎﾟｲﾝﾄ更新日.Visible = True
 
                             lbl最終ポイント更新日.Text = mudt項目Data(i).mstrName.Trim
+                            lbl最終ポイント更新日.Top = mudt項目Data(i).mintLine
                             txt最終ﾎﾟｲﾝﾄ更新日.Top = mudt項目Data(i).mintLine
                             lbl最終ポイント更新日.Left = mudt項目Data(i).mintPos1
                             txt最終ﾎﾟｲﾝﾄ更新日.Left = mudt項目Data(i).mintPos2

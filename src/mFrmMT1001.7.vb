@@ -12,14 +12,14 @@ Partial Public Class mFrmMT1001
     'XML定義を読込む
     '-----------------------
     Private Sub subXml_画面定義_Read()
-        Dim reader As System.IO.StreamReader
+        Dim reader As System.IO.StreamReader = Nothing
 
         ' The two parts are joined as they are, with no separator added between them.
         mstrXml画面定義_File = gstrAPL_PATH & mstr画面定義_File
-        ' The StreamReader is created before the Try, so an error opening the file is not handled
-        ' by this Catch.
-        reader = New System.IO.StreamReader(mstrXml画面定義_File, Shift_JIS)
+        ' The StreamReader is created inside the Try, so a file that cannot be opened is handled
+        ' by this Catch too.
         Try
+            reader = New System.IO.StreamReader(mstrXml画面定義_File, Shift_JIS)
             'XMLをデータ型に読み込み
             mXml画面定義 = serializer.Deserialize(reader)
             ' The reader is closed before the conversion so the file is not held open while the
@@ -32,12 +32,12 @@ Partial Public Class mFrmMT1001
             Call sub画面項目セット処理()
         Catch ex As Exception
             ' The Catch handles any failure in deserializing, converting or setting the screen
-            ' items. The message is shown only when it can be fetched, but the form is always
-            ' closed.
+            ' items, and in opening the file. The message is shown only when it can be fetched,
+            ' but the form is always closed.
             If gobjCommDB.FncGET_MSG(90, 90) = True Then
                 MsgBox(gobjCommDB.mstrMsg_1)
             End If
-            reader.Close()
+            If reader IsNot Nothing Then reader.Close()
             Me.Close()
         End Try
     End Sub

@@ -629,10 +629,10 @@ Partial Class mFrmMT1001
         Me.txt紹介者.Name = "txt紹介者"
         Me.txt紹介者.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.NOCHECK
         Me.txt紹介者.NnsDecimal = CType(0, Byte)
-        Me.txt紹介者.NnsDefault = "#0"
+        Me.txt紹介者.NnsDefault = ""
         Me.txt紹介者.NnsErrValue = False
         Me.txt紹介者.NnsExitCheck = True
-        Me.txt紹介者.NnsFormat = ""
+        Me.txt紹介者.NnsFormat = "#0"
         Me.txt紹介者.NnsMaxByte = 14
         Me.txt紹介者.NnsMaxValue = New Decimal(New Integer() {276447231, 23283, 0, 0})
         Me.txt紹介者.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
