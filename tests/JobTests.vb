@@ -158,6 +158,9 @@ Public Class JobTests3
                    UI.Type(frm, "txt親番号", "0")
                    UI.Type(frm, "txt入会日", "20240229")
                    Assert.Equal("2025/02/28", Ctl(Of Control)(frm, "txt有効日").Text)
+                   UI.Type(frm, "txt入会日", "20241301")
+                   Assert.Contains("入力は日付です。", UI.Shown)
+                   Assert.Equal("2025/02/28", Ctl(Of Control)(frm, "txt有効日").Text)
                    frm.Close()
                End Sub)
     End Sub
