@@ -193,7 +193,7 @@ Partial Public Class mFrmMT1001
         '/* コントロールの設定 */
         mconCONTROL = Me.txt顧客コード
         '/* 実行モードの設定 */
-        mint処理区分 = 0      '/* 主画面 */
+        mint処理区分 = フリー      '/* 主画面 */
         '/* モード設定 */
         Call sub処理区分画面設定()
         '/* 項目定義/画面情報の初期化 */

@@ -148,16 +148,16 @@ Partial Public Class mFrmMT1001
             mblnChk_Cancel = True
             Call subHome_Key_Down(0)
         ElseIf e = 5 Then
-            mint処理区分 = 0
+            mint処理区分 = フリー
             Call sub処理区分画面設定()
         ElseIf e = 6 Then
-            mint処理区分 = 1
+            mint処理区分 = 新規
             Call sub処理区分画面設定()
         ElseIf e = 7 Then
-            mint処理区分 = 2
+            mint処理区分 = 変更
             Call sub処理区分画面設定()
         ElseIf e = 8 Then
-            mint処理区分 = 3
+            mint処理区分 = 削除
             Call sub処理区分画面設定()
         ElseIf e = 9 Then
             '************************************************************************
@@ -213,18 +213,18 @@ Partial Public Class mFrmMT1001
         ' 0 free, 1 new, 2 change, 3 delete. Each mode sets its own back colour and label colour
         ' and text.
         Select Case mint処理区分
-            Case 0 '-----フリー処理
+            Case フリー '-----フリー処理
                 Call fncChangeBackColor(gcolBフリー)
                 lbl処理区分.ForeColor = gcolFフリー : lbl処理区分.Text = gstrフリー処理
-            Case 1 '-----新規処理
+            Case 新規 '-----新規処理
                 Call fncChangeBackColor(gcolB新規)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF新規 : lbl処理区分.Text = gstr新規処理
-            Case 2 '-----変更処理
+            Case 変更 '-----変更処理
                 Call fncChangeBackColor(gcolB変更)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF変更 : lbl処理区分.Text = gstr変更処理
-            Case 3 '-----削除処理
+            Case 削除 '-----削除処理
                 Call fncChangeBackColor(gcolB削除)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF削除 : lbl処理区分.Text = gstr削除処理

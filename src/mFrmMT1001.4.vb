@@ -30,17 +30,17 @@ Partial Public Class mFrmMT1001
         If gblnIni実行chk = True Then
             Select Case mint処理区分
 
-                Case 1
+                Case 新規
                     '登録確認
                     gobjCommDB.FncGET_MSG(11, 0)
                     msg = gobjCommDB.mstrMsg_1
 
-                Case 2
+                Case 変更
                     '変更確認
                     gobjCommDB.FncGET_MSG(12, 0)
                     msg = gobjCommDB.mstrMsg_1
 
-                Case 3
+                Case 削除
                     '削除確認
                     gobjCommDB.FncGET_MSG(13, 0)
                     msg = gobjCommDB.mstrMsg_1
@@ -74,7 +74,7 @@ Partial Public Class mFrmMT1001
         Ret = gobjKmf.fnc顧客_get2()
 
         '新規登録処理の場合
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             If Ret = True Then
 
                 gobjCommDB.FncGET_MSG(122, 85)
@@ -107,7 +107,7 @@ Partial Public Class mFrmMT1001
 
                 '変更処理の場合
             Else
-                If mint処理区分 = 2 Then
+                If mint処理区分 = 変更 Then
                     fnc実行処理 = fnc変更処理()
 
                     '変更処理以外の場合
@@ -125,15 +125,15 @@ Partial Public Class mFrmMT1001
         If fnc実行処理 = True Then
             Select Case mint処理区分
 
-                Case 1
+                Case 新規
                     gobjCommDB.FncGET_MSG(122, 81)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
 
-                Case 2
+                Case 変更
                     gobjCommDB.FncGET_MSG(122, 82)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
 
-                Case 3
+                Case 削除
                     gobjCommDB.FncGET_MSG(122, 83)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
 
@@ -178,7 +178,7 @@ Partial Public Class mFrmMT1001
                     '現在の処理では属性項目が選択できません
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
                 End If
                 For ii = C_生年月日 To mintMax_項目
@@ -197,7 +197,7 @@ Partial Public Class mFrmMT1001
                     '現在の処理では売掛項目が選択できません
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
                 End If
                 ' Unlike the main and attribute tabs, any enabled entry counts here, even one
@@ -216,7 +216,7 @@ Partial Public Class mFrmMT1001
                     '現在の処理ではその他項目が選択できません
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
                 End If
                 For ii = C_売価区分 To mintMax_項目
@@ -407,10 +407,10 @@ Partial Public Class mFrmMT1001
         ' With no mode chosen, a found record switches to change mode. In register mode, a found
         ' code is rejected, cleared and refocused. Modes 2 and 3 carry on.
         Select Case mint処理区分
-            Case 0
-                mint処理区分 = 2        'データがある場合、変更モードへ
+            Case フリー
+                mint処理区分 = 変更        'データがある場合、変更モードへ
 
-            Case 1
+            Case 新規
                 gobjCommDB.FncGET_MSG(122, 85)
                 mblnChk_Cancel = True
 
@@ -437,7 +437,7 @@ Partial Public Class mFrmMT1001
 
 
         Tab顧客.Enabled = True
-        Tab顧客.SelectedIndex = 0
+        Tab顧客.SelectedIndex = C_メインTab
 
         Tab顧客.Focus()
 
@@ -490,11 +490,11 @@ Partial Public Class mFrmMT1001
         ' With no mode chosen, a missing record switches to register mode. Register mode carries
         ' on. Change and delete reject the code and refocus it.
         Select Case mint処理区分
-            Case 0
+            Case フリー
                 '顧客テーブルにデータがない時
-                mint処理区分 = 1        'データがない場合、登録モードへ
+                mint処理区分 = 新規        'データがない場合、登録モードへ
 
-            Case 1
+            Case 新規
 
 
             Case Else
@@ -523,7 +523,7 @@ Partial Public Class mFrmMT1001
 
 
         Tab顧客.Enabled = True
-        Tab顧客.SelectedIndex = 0
+        Tab顧客.SelectedIndex = C_メインTab
 
         mblnChk_Cancel = True
         '履歴番号へ移動

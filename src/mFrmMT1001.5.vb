@@ -125,9 +125,9 @@ Partial Public Class mFrmMT1001
 		Dim dtePrev As Date
 		Dim intAdd As Integer = 0
 
-		' The expiry date is recalculated only when mint処理区分 is 1. In other modes 有効日 keeps
+		' The expiry date is recalculated only when mint処理区分 is 新規. In other modes 有効日 keeps
 		' whatever it holds.
-		If mint処理区分 = 1 AndAlso IsDate(txt入会日.Text) Then
+		If mint処理区分 = 新規 AndAlso IsDate(txt入会日.Text) Then
 			' Text converts to Date implicitly here; text that is not a valid date leaves the
 			' expiry date as it is, and the box's own check reports it.
 			dtePrev = txt入会日.Text

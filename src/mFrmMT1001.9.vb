@@ -265,7 +265,7 @@ Partial Public Class mFrmMT1001
 		' that read the flag can tell these changes come from initialisation.
 		With Me.Tab顧客
 			.Enabled = False
-			.SelectedIndex = 0
+			.SelectedIndex = C_メインTab
 		End With
 		' Cleared only after the mode and tab changes are done.
 		mblnChk_Cancel = False
