@@ -9,17 +9,17 @@ Partial Class mFrmMT1001
         '
         'txtメールアドレス
         '
-        CType(Me.txtメールアドレス, System.Windows.Forms.Control).Tag = "12"
+        Me.txtメールアドレス.Tag = "12"
         '
         'txt携帯番号
         '
-        CType(Me.txt携帯番号, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt携帯番号.AcceptsReturn = True
         Me.txt携帯番号.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt携帯番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt携帯番号, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt携帯番号.HideSelection = False
         Me.txt携帯番号.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt携帯番号.Location = New System.Drawing.Point(173, 149)
-        CType(Me.txt携帯番号, System.Windows.Forms.TextBoxBase).MaxLength = 15
+        Me.txt携帯番号.MaxLength = 15
         Me.txt携帯番号.Name = "txt携帯番号"
         Me.txt携帯番号.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt携帯番号.NnsDecimal = 0
@@ -42,13 +42,13 @@ Partial Class mFrmMT1001
         '
         'txtFAX番号
         '
-        CType(Me.txtFAX番号, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txtFAX番号.AcceptsReturn = True
         Me.txtFAX番号.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txtFAX番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txtFAX番号, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txtFAX番号.HideSelection = False
         Me.txtFAX番号.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txtFAX番号.Location = New System.Drawing.Point(173, 121)
-        CType(Me.txtFAX番号, System.Windows.Forms.TextBoxBase).MaxLength = 15
+        Me.txtFAX番号.MaxLength = 15
         Me.txtFAX番号.Name = "txtFAX番号"
         Me.txtFAX番号.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txtFAX番号.NnsDecimal = 0
@@ -71,13 +71,13 @@ Partial Class mFrmMT1001
         '
         'txt電話番号
         '
-        CType(Me.txt電話番号, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt電話番号.AcceptsReturn = True
         Me.txt電話番号.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt電話番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt電話番号, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt電話番号.HideSelection = False
         Me.txt電話番号.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt電話番号.Location = New System.Drawing.Point(173, 93)
-        CType(Me.txt電話番号, System.Windows.Forms.TextBoxBase).MaxLength = 15
+        Me.txt電話番号.MaxLength = 15
         Me.txt電話番号.Name = "txt電話番号"
         Me.txt電話番号.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt電話番号.NnsDecimal = 0
@@ -100,13 +100,13 @@ Partial Class mFrmMT1001
         '
         'txtカナ名
         '
-        CType(Me.txtカナ名, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txtカナ名.AcceptsReturn = True
         Me.txtカナ名.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txtカナ名.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txtカナ名, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txtカナ名.HideSelection = False
         Me.txtカナ名.ImeMode = System.Windows.Forms.ImeMode.KatakanaHalf
         Me.txtカナ名.Location = New System.Drawing.Point(173, 65)
-        CType(Me.txtカナ名, System.Windows.Forms.TextBoxBase).MaxLength = 32
+        Me.txtカナ名.MaxLength = 32
         Me.txtカナ名.Name = "txtカナ名"
         Me.txtカナ名.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txtカナ名.NnsDecimal = 0
@@ -129,13 +129,13 @@ Partial Class mFrmMT1001
         '
         'txt顧客名
         '
-        CType(Me.txt顧客名, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt顧客名.AcceptsReturn = True
         Me.txt顧客名.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt顧客名.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt顧客名, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt顧客名.HideSelection = False
         Me.txt顧客名.ImeMode = System.Windows.Forms.ImeMode.Hiragana
         Me.txt顧客名.Location = New System.Drawing.Point(173, 37)
-        CType(Me.txt顧客名, System.Windows.Forms.TextBoxBase).MaxLength = 40
+        Me.txt顧客名.MaxLength = 40
         Me.txt顧客名.Name = "txt顧客名"
         Me.txt顧客名.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt顧客名.NnsDecimal = 0
@@ -158,10 +158,10 @@ Partial Class mFrmMT1001
         '
         'txt履歴コード
         '
-        CType(Me.txt履歴コード, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt履歴コード.AcceptsReturn = True
         Me.txt履歴コード.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt履歴コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt履歴コード, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt履歴コード.HideSelection = False
         Me.txt履歴コード.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt履歴コード.Location = New System.Drawing.Point(173, 9)
         Me.txt履歴コード.Name = "txt履歴コード"
@@ -183,7 +183,7 @@ Partial Class mFrmMT1001
         Me.txt履歴コード.Size = New System.Drawing.Size(120, 22)
         Me.txt履歴コード.TabIndex = 3
         Me.txt履歴コード.Tag = "6"
-        CType(Me.txt履歴コード, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt履歴コード.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl紹介者
         '
@@ -394,10 +394,10 @@ Partial Class mFrmMT1001
         '
         Me.txtポイントランク.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txtポイントランク.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txtポイントランク, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txtポイントランク.HideSelection = False
         Me.txtポイントランク.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txtポイントランク.Location = New System.Drawing.Point(234, 258)
-        CType(Me.txtポイントランク, System.Windows.Forms.TextBoxBase).MaxLength = 2
+        Me.txtポイントランク.MaxLength = 2
         Me.txtポイントランク.Name = "txtポイントランク"
         Me.txtポイントランク.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txtポイントランク.NnsDecimal = 0
@@ -417,7 +417,7 @@ Partial Class mFrmMT1001
         Me.txtポイントランク.Size = New System.Drawing.Size(80, 22)
         Me.txtポイントランク.TabIndex = 102
         Me.txtポイントランク.Tag = "57"
-        CType(Me.txtポイントランク, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtポイントランク.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txtポイントランク.Visible = False
         '
         'lblポイントランク
@@ -447,13 +447,13 @@ Partial Class mFrmMT1001
         '
         'txt職業
         '
-        CType(Me.txt職業, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt職業.AcceptsReturn = True
         Me.txt職業.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt職業.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt職業, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt職業.HideSelection = False
         Me.txt職業.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt職業.Location = New System.Drawing.Point(234, 167)
-        CType(Me.txt職業, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt職業.MaxLength = 4
         Me.txt職業.Name = "txt職業"
         Me.txt職業.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt職業.NnsDecimal = 0
@@ -473,7 +473,7 @@ Partial Class mFrmMT1001
         Me.txt職業.Size = New System.Drawing.Size(80, 22)
         Me.txt職業.TabIndex = 100
         Me.txt職業.Tag = "30"
-        CType(Me.txt職業, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt職業.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl職業
         '
@@ -597,10 +597,10 @@ Partial Class mFrmMT1001
         '
         Me.txt自由６.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt自由６.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt自由６, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt自由６.HideSelection = False
         Me.txt自由６.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt自由６.Location = New System.Drawing.Point(665, 235)
-        CType(Me.txt自由６, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt自由６.MaxLength = 4
         Me.txt自由６.Name = "txt自由６"
         Me.txt自由６.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt自由６.NnsDecimal = 0
@@ -620,7 +620,7 @@ Partial Class mFrmMT1001
         Me.txt自由６.Size = New System.Drawing.Size(90, 22)
         Me.txt自由６.TabIndex = 72
         Me.txt自由６.Tag = "38"
-        CType(Me.txt自由６, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt自由６.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl自由６
         '
@@ -638,10 +638,10 @@ Partial Class mFrmMT1001
         '
         Me.txt自由５.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt自由５.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt自由５, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt自由５.HideSelection = False
         Me.txt自由５.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt自由５.Location = New System.Drawing.Point(665, 199)
-        CType(Me.txt自由５, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt自由５.MaxLength = 4
         Me.txt自由５.Name = "txt自由５"
         Me.txt自由５.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt自由５.NnsDecimal = 0
@@ -661,7 +661,7 @@ Partial Class mFrmMT1001
         Me.txt自由５.Size = New System.Drawing.Size(90, 22)
         Me.txt自由５.TabIndex = 70
         Me.txt自由５.Tag = "37"
-        CType(Me.txt自由５, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt自由５.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl自由５
         '
@@ -679,10 +679,10 @@ Partial Class mFrmMT1001
         '
         Me.txt自由４.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt自由４.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt自由４, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt自由４.HideSelection = False
         Me.txt自由４.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt自由４.Location = New System.Drawing.Point(665, 169)
-        CType(Me.txt自由４, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt自由４.MaxLength = 4
         Me.txt自由４.Name = "txt自由４"
         Me.txt自由４.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt自由４.NnsDecimal = 0
@@ -702,7 +702,7 @@ Partial Class mFrmMT1001
         Me.txt自由４.Size = New System.Drawing.Size(90, 22)
         Me.txt自由４.TabIndex = 68
         Me.txt自由４.Tag = "36"
-        CType(Me.txt自由４, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt自由４.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl自由４
         '
@@ -720,10 +720,10 @@ Partial Class mFrmMT1001
         '
         Me.txt自由３.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt自由３.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt自由３, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt自由３.HideSelection = False
         Me.txt自由３.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt自由３.Location = New System.Drawing.Point(665, 138)
-        CType(Me.txt自由３, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt自由３.MaxLength = 4
         Me.txt自由３.Name = "txt自由３"
         Me.txt自由３.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt自由３.NnsDecimal = 0
@@ -743,7 +743,7 @@ Partial Class mFrmMT1001
         Me.txt自由３.Size = New System.Drawing.Size(90, 22)
         Me.txt自由３.TabIndex = 66
         Me.txt自由３.Tag = "35"
-        CType(Me.txt自由３, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt自由３.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl自由３
         '
@@ -761,10 +761,10 @@ Partial Class mFrmMT1001
         '
         Me.txt自由２.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt自由２.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt自由２, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt自由２.HideSelection = False
         Me.txt自由２.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt自由２.Location = New System.Drawing.Point(665, 104)
-        CType(Me.txt自由２, System.Windows.Forms.TextBoxBase).MaxLength = 4
+        Me.txt自由２.MaxLength = 4
         Me.txt自由２.Name = "txt自由２"
         Me.txt自由２.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt自由２.NnsDecimal = 0
@@ -784,7 +784,7 @@ Partial Class mFrmMT1001
         Me.txt自由２.Size = New System.Drawing.Size(90, 22)
         Me.txt自由２.TabIndex = 64
         Me.txt自由２.Tag = "34"
-        CType(Me.txt自由２, System.Windows.Forms.TextBox).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt自由２.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbl自由２
         '
@@ -800,14 +800,14 @@ Partial Class mFrmMT1001
         '
         'txt顧客名属性
         '
-        CType(Me.txt顧客名属性, System.Windows.Forms.TextBox).AcceptsReturn = True
+        Me.txt顧客名属性.AcceptsReturn = True
         Me.txt顧客名属性.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.txt顧客名属性.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.txt顧客名属性.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        CType(Me.txt顧客名属性, System.Windows.Forms.TextBoxBase).HideSelection = False
+        Me.txt顧客名属性.HideSelection = False
         Me.txt顧客名属性.ImeMode = System.Windows.Forms.ImeMode.Hiragana
         Me.txt顧客名属性.Location = New System.Drawing.Point(199, 17)
-        CType(Me.txt顧客名属性, System.Windows.Forms.TextBoxBase).MaxLength = 40
+        Me.txt顧客名属性.MaxLength = 40
         Me.txt顧客名属性.Name = "txt顧客名属性"
         Me.txt顧客名属性.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数記号
         Me.txt顧客名属性.NnsDecimal = 0

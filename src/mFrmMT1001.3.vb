@@ -379,13 +379,13 @@ Partial Public Class mFrmMT1001
             Else
                 Select Case Me.ActiveControl.Name
                     Case "txt顧客コード"
-                        txt顧客コード.Text = Format((objKComF.mlngOutCD), "#0")
+                        txt顧客コード.Text = Format(objKComF.mlngOutCD, "#0")
                         txt顧客名.Text = fncGet顧客名(objKComF.mlngOutCD)
                         mblnChk_Cancel = False
                         CntFP.Focus()
                         txt履歴コード.Focus()
                     Case "txt履歴コード"
-                        txt履歴コード.Text = Format((objKComF.mlngOutCD), "#0")
+                        txt履歴コード.Text = Format(objKComF.mlngOutCD, "#0")
                     Case "txt郵便番号"
                         txt郵便番号.Text = Format(objKComF.mlngOutCD, "000-0000")
                         ' Address lines are filled from the postal lookup only when empty, so

@@ -244,7 +244,6 @@ Partial Public Class mFrmMT1001
         Dim myBrush As System.Drawing.Brush
         Dim myControl As System.Windows.Forms.TabControl
         Dim myText As String
-        Dim rect As Rectangle
         Dim sformat As StringFormat
         Dim blnExitCheck As Boolean = NnsTextBox.NnsTextBox.NnsExitCheckSh
 
@@ -252,8 +251,6 @@ Partial Public Class mFrmMT1001
         myText = myControl.TabPages.Item(e.Index).Text
 
         sformat = New StringFormat
-
-        rect = New Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
 
         ' The exit check on NnsTextBox is shared and stays off while the tab is painted. It is set
         ' back to what it was before at the end.
@@ -273,7 +270,7 @@ Partial Public Class mFrmMT1001
             e.Graphics.FillRectangle(System.Drawing.Brushes.White, e.Bounds)
         End If
 
-        e.Graphics.DrawString(myText, e.Font, myBrush, rect, sformat)
+        e.Graphics.DrawString(myText, e.Font, myBrush, e.Bounds, sformat)
         sformat.Dispose()
 
         NnsTextBox.NnsTextBox.NnsExitCheckSh = blnExitCheck

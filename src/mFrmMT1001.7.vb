@@ -130,22 +130,20 @@ Partial Public Class mFrmMT1001
     ''' message and closes the form.
     ''' </summary>
     Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim intJ As Integer
-        intJ = intI
-        mudt項目Data(intJ).mstrName = strData(0)
-        mudt項目Data(intJ).mintLevel = CInt(strData(1))
-        mudt項目Data(intJ).mintTag = CInt(strData(2))
-        mudt項目Data(intJ).mintLine = CInt(strData(3))
-        mudt項目Data(intJ).mintPos1 = CInt(strData(4))
-        mudt項目Data(intJ).mintPos2 = CInt(strData(5))
-        mudt項目Data(intJ).mintPos3 = CInt(strData(6))
-        mudt項目Data(intJ).mintPos4 = CInt(strData(7))
-        mudt項目Data(intJ).mintIndex = CInt(strData(8))
-        mudt項目Data(intJ).mintTabStop = CInt(strData(9))
-        mudt項目Data(intJ).mintHome = CInt(strData(10))
-        mudt項目Data(intJ).mstrNewSet = CStr(strData(11))
-        mudt項目Data(intJ).mstrMemo1 = CStr(strData(12))
-        mudt項目Data(intJ).mstrMemo2 = CStr(strData(13))
+        mudt項目Data(intI).mstrName = strData(0)
+        mudt項目Data(intI).mintLevel = CInt(strData(1))
+        mudt項目Data(intI).mintTag = CInt(strData(2))
+        mudt項目Data(intI).mintLine = CInt(strData(3))
+        mudt項目Data(intI).mintPos1 = CInt(strData(4))
+        mudt項目Data(intI).mintPos2 = CInt(strData(5))
+        mudt項目Data(intI).mintPos3 = CInt(strData(6))
+        mudt項目Data(intI).mintPos4 = CInt(strData(7))
+        mudt項目Data(intI).mintIndex = CInt(strData(8))
+        mudt項目Data(intI).mintTabStop = CInt(strData(9))
+        mudt項目Data(intI).mintHome = CInt(strData(10))
+        mudt項目Data(intI).mstrNewSet = strData(11)
+        mudt項目Data(intI).mstrMemo1 = strData(12)
+        mudt項目Data(intI).mstrMemo2 = strData(13)
     End Sub
 
     ''' <summary>
