@@ -74,7 +74,7 @@ Public Class FrmMT1001_設定
 	''' <summary>
 	'''  キーUP時の処理
 	''' </summary>
-	Private Sub FrmMT1001_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+	Private Sub FrmMT1001_設定_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
 	End Sub
 
 	''' <summary>

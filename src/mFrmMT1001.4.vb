@@ -481,7 +481,7 @@ Partial Public Class mFrmMT1001
 
     End Sub
 
-    Private Sub sub顧客読込_NG(ByVal intCCd As Long)
+    Private Sub sub顧客読込_NG(ByVal lngCCd As Long)
 
 
         ' With no mode chosen, a missing record switches to register mode. Register mode carries
@@ -497,7 +497,7 @@ Partial Public Class mFrmMT1001
             Case Else
                 gobjCommDB.FncGET_MSG(122, 86)
                 mblnChk_Cancel = True
-                MsgBox(gobjCommDB.mstrMsg_1 & Format(intCCd, " #0 ") & gobjCommDB.mstrMsg_2, MsgBoxStyle.OkOnly, "注意")
+                MsgBox(gobjCommDB.mstrMsg_1 & Format(lngCCd, " #0 ") & gobjCommDB.mstrMsg_2, MsgBoxStyle.OkOnly, "注意")
 
                 txt顧客コード.Text = Nothing
                 mblnChk_Cancel = True

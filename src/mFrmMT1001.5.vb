@@ -203,7 +203,7 @@ Partial Public Class mFrmMT1001
 
     Private Sub txt郵便番号_LostFocus(sender As Object, e As EventArgs) Handles txt郵便番号.LostFocus
         Dim strBuff As String
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
 
         mblnERR_On = False
         ' The check is skipped when focus was moved by code (mblnChk_Cancel) or the control
@@ -213,24 +213,24 @@ Partial Public Class mFrmMT1001
         Else
             strBuff = txt郵便番号.Text.Trim
             ' Hyphens are removed before conversion, so 123-4567 and 1234567 give the same key.
-            lngBuff = Val(Replace(strBuff, "-", ""))
+            intBuff = Val(Replace(strBuff, "-", ""))
 
-            If lngBuff = 0 Then
+            If intBuff = 0 Then
                 txt郵便番号.Text = Nothing
             Else
                 ' Up to 3 digits is taken as the first part only. For example, 123 shows as
                 ' 123-0000 and is looked up as 1230000.
-                If lngBuff < 1000 Then
+                If intBuff < 1000 Then
                     '3桁以下
-                    txt郵便番号.Text = Format(lngBuff, "000") & "-0000"
-                    lngBuff = lngBuff * 10000
+                    txt郵便番号.Text = Format(intBuff, "000") & "-0000"
+                    intBuff = intBuff * 10000
                 Else
                     ' 4 to 7 digits are zero-padded to 7. For example, 12345 shows as 001-2345.
-                    txt郵便番号.Text = Format(lngBuff, "000-0000")
+                    txt郵便番号.Text = Format(intBuff, "000-0000")
                 End If
                 ' A fresh one-element array, so the lookup sees only this key.
                 gobjZipmf.mudtZIPMF = New clsZIPMF.mclsZIPMF.Data(0) {}
-                gobjZipmf.mudtZIPMF(0).mintCD = lngBuff
+                gobjZipmf.mudtZIPMF(0).mintCD = intBuff
 
                 If gobjZipmf.fnc郵便番号_get = True Then
 
@@ -377,7 +377,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt地区_LostFocus(sender As Object, e As EventArgs) Handles txt地区.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -385,11 +385,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt地区.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt地区.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt地区.Text)
+            If intBuff = 0 Then
                 lbl地区名.Text = Nothing
             Else
-                strBuff = fncGetSName(90, lngBuff)
+                strBuff = fncGetSName(90, intBuff)
                 If strBuff = Nothing Then
                     lbl地区名.Text = "地区未登録"
                     mblnChk_Cancel = True
@@ -405,7 +405,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt自由１_LostFocus(sender As Object, e As EventArgs) Handles txt自由１.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -413,11 +413,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由１.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由１.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由１.Text)
+            If intBuff = 0 Then
                 lbl自由名１.Text = Nothing
             Else
-                strBuff = fncGetSName(91, lngBuff).Trim
+                strBuff = fncGetSName(91, intBuff).Trim
                 If strBuff = Nothing Then
                     ' gstrFreeCode indexes 0 to 5 supply the captions for free codes 1 to 6 (main
                     ' codes 91 to 96).
@@ -435,7 +435,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt自由２_LostFocus(sender As Object, e As EventArgs) Handles txt自由２.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -443,11 +443,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由２.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由２.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由２.Text)
+            If intBuff = 0 Then
                 lbl自由名２.Text = Nothing
             Else
-                strBuff = fncGetSName(92, lngBuff).Trim
+                strBuff = fncGetSName(92, intBuff).Trim
                 If strBuff = Nothing Then
                     lbl自由名２.Text = gstrFreeCode(1) & "未登録"
                     mblnChk_Cancel = True
@@ -463,7 +463,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt自由３_LostFocus(sender As Object, e As EventArgs) Handles txt自由３.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -471,11 +471,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由３.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由３.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由３.Text)
+            If intBuff = 0 Then
                 lbl自由名３.Text = Nothing
             Else
-                strBuff = fncGetSName(93, lngBuff).Trim
+                strBuff = fncGetSName(93, intBuff).Trim
                 If strBuff = Nothing Then
                     lbl自由名３.Text = gstrFreeCode(2) & "未登録"
                     mblnChk_Cancel = True
@@ -491,7 +491,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt自由４_LostFocus(sender As Object, e As EventArgs) Handles txt自由４.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -499,11 +499,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由４.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由４.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由４.Text)
+            If intBuff = 0 Then
                 lbl自由名４.Text = Nothing
             Else
-                strBuff = fncGetSName(94, lngBuff).Trim
+                strBuff = fncGetSName(94, intBuff).Trim
                 If strBuff = Nothing Then
                     lbl自由名４.Text = gstrFreeCode(3) & "未登録"
                     mblnChk_Cancel = True
@@ -519,7 +519,7 @@ Partial Public Class mFrmMT1001
     End Sub
 
     Private Sub txt自由５_LostFocus(sender As Object, e As EventArgs) Handles txt自由５.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -527,11 +527,11 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由５.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由５.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由５.Text)
+            If intBuff = 0 Then
                 lbl自由名５.Text = Nothing
             Else
-                strBuff = fncGetSName(95, lngBuff).Trim
+                strBuff = fncGetSName(95, intBuff).Trim
                 If strBuff = Nothing Then
                     lbl自由名５.Text = gstrFreeCode(4) & "未登録"
                     mblnChk_Cancel = True
@@ -548,7 +548,7 @@ Partial Public Class mFrmMT1001
 
 
     Private Sub txt自由６_LostFocus(sender As Object, e As EventArgs) Handles txt自由６.LostFocus
-        Dim lngBuff As Integer
+        Dim intBuff As Integer
         Dim strBuff As String
 
         mblnERR_On = False
@@ -556,13 +556,13 @@ Partial Public Class mFrmMT1001
         If mblnChk_Cancel = True Or txt自由６.NnsErrValue Then
             '未処理
         Else
-            lngBuff = Val(txt自由６.Text)
-            If lngBuff = 0 Then
+            intBuff = Val(txt自由６.Text)
+            If intBuff = 0 Then
                 lbl自由名６.Text = Nothing
             Else
-                strBuff = fncGetSName(96, lngBuff).Trim
+                strBuff = fncGetSName(96, intBuff).Trim
                 If strBuff = Nothing Then
-                    If lngBuff <> 0 Then
+                    If intBuff <> 0 Then
                         lbl自由名６.Text = gstrFreeCode(5) & "未登録"
                         mblnChk_Cancel = True
                         txt自由６.Focus()

@@ -283,11 +283,11 @@ Partial Public Class mFrmMT1001
 		'----------------------------------------------------
 		'伝票番号取得
 		'----------------------------------------------------
-		Dim lngDENNO As Integer
+		Dim intDENNO As Integer
 		' The slip number is drawn before the points are compared, so a number is used up even
 		' when the two values are equal.
 		gobjCommDB.pfcGetUriitzSEQ_999()
-		lngDENNO = gobjCommDB.mintUritzSEQ_999
+		intDENNO = gobjCommDB.mintUritzSEQ_999
 		'-----------------------------------------------------
 		If intOld <> intNew Then
 
@@ -325,7 +325,7 @@ Partial Public Class mFrmMT1001
 					.lngKYAKU = Val(txt履歴コード.Text)
 					.lngCCD = txt顧客コード.Text
 					.intDDATE = .intS_DATE
-					.intDENP = lngDENNO
+					.intDENP = intDENNO
 				End With
 				'------------------------------------------
 				With .mudtT(1)
@@ -344,10 +344,10 @@ Partial Public Class mFrmMT1001
 				.mintTNMTNO = gintIni端末
 				.mstrPGMID = gstrPGMID
 				'-----------------------------------------
-				Dim rtnOracle As System.Data.OracleClient.OracleTransaction = .mcnnMate.BeginTransaction()
+				Dim trnOracle As System.Data.OracleClient.OracleTransaction = .mcnnMate.BeginTransaction()
 				' The transaction is handed to objURTZ so that the insert and the sales-total
 				' write both run inside it.
-				.mtrnOracle = rtnOracle
+				.mtrnOracle = trnOracle
 				bln = True
 				'-------------------------------------
 				'INSERT文作成
@@ -366,11 +366,11 @@ Partial Public Class mFrmMT1001
 				' The commit happens only when both steps succeeded; otherwise both are rolled
 				' back, so no transaction stays open on the shared connection.
 				If bln = True Then
-					rtnOracle.Commit()
+					trnOracle.Commit()
 				Else
-					rtnOracle.Rollback()
+					trnOracle.Rollback()
 				End If
-				rtnOracle.Dispose()
+				trnOracle.Dispose()
 			End With
 		End If
 		objURTZ = Nothing
