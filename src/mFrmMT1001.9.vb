@@ -139,7 +139,6 @@ Partial Public Class mFrmMT1001
 			.mintSETDATE = gobjKmf.mudtKMF(0).mintSETDATE		'	ｶｲﾀｸ_YMD						NUMBER
 			.mintHENDATE = gobjKmf.mudtKMF(0).mintHENDATE		'	HEN_YMD							NUMBER
 			.mintDELDATE = gobjKmf.mudtKMF(0).mintDELDATE		'	DEL_YMD							NUMBER
-			.mintDELDATE = gobjKmf.mudtKMF(0).mintDELDATE		'	DEL_YMD							NUMBER
 			.mintKOSDATE = gobjKmf.mudtKMF(0).mintKOSDATE		'	KOS_DATE						NUMBER
 			.mintKOSTIME = gobjKmf.mudtKMF(0).mintKOSTIME		'	KOS_TIME
 			.mintTNMTNO = gobjKmf.mudtKMF(0).mintTNMTNO	 	'	TNMTNO
@@ -238,8 +237,7 @@ Partial Public Class mFrmMT1001
 		txt備考.Text = Nothing
 
 		With Me
-			' Fkey is declared here without bounds, so it must already be sized to at least
-			' index 17 before this runs; entries not listed keep their previous state.
+			' Entries not listed keep their previous state.
 			Fkey(1) = True
 			Fkey(3) = True
 			Fkey(5) = True
@@ -255,7 +253,7 @@ Partial Public Class mFrmMT1001
 		End With
 		'「ｷｬﾝｾﾙｸﾘｯｸ処理 (True:mcanc_Click()にて処理)
 		mblnChk_Cancel = True
-		' A configured mode of 0 to 2 (new, update, reference) becomes the processing mode; 3
+		' A configured mode of 0 to 2 (フリー, 新規, 変更) becomes the processing mode; 3
 		' or more leaves the current mode as it is.
 		If gintIniメンテMode < 3 Then
 			mint処理区分 = gintIniメンテMode
