@@ -94,7 +94,7 @@ Partial Public Class mFrmMT1001
         cntTextBox(C_DM送付) = txtDM
         ' Slots 0 and 1 never get handlers, and slots left as Nothing (会社, 買上集計, メール送付, 売掛) are
         ' skipped. The array must hold at least mintMax_項目 + 1 elements.
-        For i As Integer = 2 To mintMax_項目
+        For i As Integer = C_顧客 To mintMax_項目
             If cntTextBox(i) IsNot Nothing Then
                 ' Shown is raised only the first time the form is displayed, so each field gets
                 ' these handlers once.
