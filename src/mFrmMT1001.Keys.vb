@@ -12,16 +12,6 @@ Imports MT1001.ModMT1001_Main
 Partial Public Class mFrmMT1001
     Inherits Form
 
-#Region "@（レコードバッファー：変数宣言）"
-
-    ' 項目バッファー
-
-    ' チェックキャンセルFLAG
-    '******************************************************************************************************************************
-
-
-#End Region
-
 #Region "@（画面処理：キー制御）"
     Private Sub FrmMt1001_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Field checks are suppressed while a key is being handled and are only re-enabled where

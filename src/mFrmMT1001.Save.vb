@@ -3,8 +3,6 @@ Imports MT1001.ModMT1001_Main
 Partial Public Class mFrmMT1001
     Inherits System.Windows.Forms.Form
 
-    '使用する項目の有効・無効（True:有効、False:無効）
-
     '---------------------------------------------------------------------------
     ' 機能      : 新規登録処理
     ' 返り値    : 

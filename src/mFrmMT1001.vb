@@ -57,6 +57,7 @@ Partial Public Class mFrmMT1001
 
     'XMLデータ保存用
     Dim mintMax_項目 As Integer = 59
+    ' 項目バッファー
     ''' <summary>
     ''' VB array bounds are upper bounds, so this holds 60 entries, indexed 0 to 59. Field
     ''' initializers run in declaration order, so mintMax_項目 must stay declared above every array
@@ -64,6 +65,7 @@ Partial Public Class mFrmMT1001
     ''' </summary>
     Dim mudt項目Data(mintMax_項目) As 項目
 
+    '使用する項目の有効・無効（True:有効、False:無効）
     ''' <summary>
     ''' This array is sized from the same bound as mudt項目Data and cntTextBox, so an index valid in
     ''' one is valid in the others. Keep all three declarations on mintMax_項目 so they cannot drift
@@ -107,7 +109,7 @@ Partial Public Class mFrmMT1001
     ''' <summary>
     ''' These Boolean flags start as False when the form is created.
     ''' </summary>
-    Dim mblnChk_Cancel As Boolean
+    Dim mblnChk_Cancel As Boolean ' チェックキャンセルFLAG
     Dim mblnERR_On As Boolean
     Dim mblnFButton_On As Boolean
     Dim mblnEnd As Boolean
