@@ -276,7 +276,7 @@ Partial Public Class mFrmMT1001
 	''' <param name="intOld">変更前ポイント</param>
 	''' <param name="intNew">変更後ポイント</param>
 	Private Sub sub顧客ポイント履歴(ByVal intOld As Integer, ByVal intNew As Integer)
-		Dim bln As Boolean
+		Dim blnRtn As Boolean
 		Dim objURTZ As New clsURTZ.ClsURTZ
 		'----------------------------------------------------
 		'伝票番号取得
@@ -346,24 +346,24 @@ Partial Public Class mFrmMT1001
 				' The transaction is handed to objURTZ so that the insert and the sales-total
 				' write both run inside it.
 				.mtrnOracle = trnOracle
-				bln = True
+				blnRtn = True
 				'-------------------------------------
 				'INSERT文作成
 				.subMakeSQL_Insert_T(1)                 'INSERT
 				'-----------------------------------------
 				If .FncSQL_Write_Exec = True Then         'SQL実行関数
 					' The sales-total write runs only after the insert succeeded; either
-					' failure leaves bln False.
-					If .Fnc売上合計履歴_Write_Syori(1, 1) = False Then bln = False
+					' failure leaves blnRtn False.
+					If .Fnc売上合計履歴_Write_Syori(1, 1) = False Then blnRtn = False
 				Else
 					'----------------------
 					' ＳＱＬ実行失敗時
 					'----------------------
-					bln = False
+					blnRtn = False
 				End If
 				' The commit happens only when both steps succeeded; otherwise both are rolled
 				' back, so no transaction stays open on the shared connection.
-				If bln = True Then
+				If blnRtn = True Then
 					trnOracle.Commit()
 				Else
 					trnOracle.Rollback()
